@@ -70,7 +70,7 @@ Public Class DocBrowser
         Catch ex As Exception
             ' The icon is shrunk to a 32x32 thumbnail before it becomes the notification's corner
             ' image.
-            img = System.Drawing.Image.FromFile("C:\VBPowerPackSample\wgcustomerdetails.ico")
+            img = System.Drawing.Image.FromFile(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wgcustomerdetails.ico"))
             'Creates the thumbnail image
             'and sets it as NotificationWindow1's corner image
             NotificationWindow1.CornerImage = img.GetThumbnailImage(32, 32, Nothing, CType(Nothing, IntPtr))
@@ -101,7 +101,7 @@ Public Class DocBrowser
             ' A failure here is shown as a notification with the file name.
             proc.Start()
         Catch ex As Exception
-            img = System.Drawing.Image.FromFile("C:\VBPowerPackSample\wgcustomerdetails.ico")
+            img = System.Drawing.Image.FromFile(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wgcustomerdetails.ico"))
             'Creates the thumbnail image
             'and sets it as NotificationWindow1's corner image
             NotificationWindow1.CornerImage = img.GetThumbnailImage(32, 32, Nothing, CType(Nothing, IntPtr))
