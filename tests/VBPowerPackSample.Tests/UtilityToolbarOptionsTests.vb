@@ -6,7 +6,7 @@ Public Class UtilityToolbarOptionsTests
             options.UtilityToolbarAppearance = 1
             options.UtilityToolbarIcons = 0
             options.UtilityToolbarText = 1
-            Dim loaded As Boolean()
+            Dim loaded As Boolean() = Nothing
             WhenShown(Of UtilityToolbarOptions)(
                 Sub(dialog)
                     loaded = {dialog.optFlat.Checked, dialog.optSmall.Checked, dialog.optSelectiveText.Checked}
