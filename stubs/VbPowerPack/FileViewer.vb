@@ -36,8 +36,6 @@ Public Class FileViewer
         Columns.Add("Size", 70, HorizontalAlignment.Right)
         Columns.Add("Type", 50)
         Columns.Add("Modified", 120)
-        entries = Read(mPath, mPattern)
-        Fill()
     End Sub
 
     ''' <summary>
@@ -49,9 +47,7 @@ Public Class FileViewer
             Return mPath
         End Get
         Set(ByVal Value As String)
-            entries = Read(Value, mPattern)
-            mPath = Value
-            Fill()
+            List(Value, mPattern)
         End Set
     End Property
 
@@ -63,9 +59,7 @@ Public Class FileViewer
             Return mPattern
         End Get
         Set(ByVal Value As String)
-            entries = Read(mPath, Value)
-            mPattern = Value
-            Fill()
+            List(mPath, Value)
         End Set
     End Property
 
@@ -105,13 +99,17 @@ Public Class FileViewer
         End Get
     End Property
 
-    Private Shared Function Read(ByVal folder As String, ByVal pattern As String) As FileSystemInfo()
+    ' Reads the entries before anything changes, so a folder that can't be listed leaves all as it was.
+    Private Sub List(ByVal folder As String, ByVal pattern As String)
         If folder = Computer Then
-            Return Array.ConvertAll(Directory.GetLogicalDrives(), Function(d) CType(New DirectoryInfo(d), FileSystemInfo))
+            entries = Array.ConvertAll(Directory.GetLogicalDrives(), Function(d) CType(New DirectoryInfo(d), FileSystemInfo))
+        Else
+            entries = New DirectoryInfo(folder).GetFiles(If(pattern = "", "*", pattern))
         End If
-        If pattern = "" Then pattern = "*"
-        Return New DirectoryInfo(folder).GetFiles(pattern)
-    End Function
+        mPath = folder
+        mPattern = pattern
+        Fill()
+    End Sub
 
     Private Function Key(ByVal entry As FileSystemInfo) As IComparable
         Select Case mSortBy
