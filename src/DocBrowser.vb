@@ -70,10 +70,13 @@ Public Class DocBrowser
         Catch ex As Exception
             ' The icon is shrunk to a 32x32 thumbnail before it becomes the notification's corner
             ' image.
-            img = System.Drawing.Image.FromFile(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wgcustomerdetails.ico"))
-            'Creates the thumbnail image
-            'and sets it as NotificationWindow1's corner image
-            NotificationWindow1.CornerImage = img.GetThumbnailImage(32, 32, Nothing, CType(Nothing, IntPtr))
+            If NotificationWindow1.CornerImage Is Nothing Then
+                img = System.Drawing.Image.FromFile(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wgcustomerdetails.ico"))
+                'Creates the thumbnail image
+                'and sets it as NotificationWindow1's corner image
+                NotificationWindow1.CornerImage = img.GetThumbnailImage(32, 32, Nothing, CType(Nothing, IntPtr))
+                img.Dispose()
+            End If
             frmNotification = NotificationWindow1.Notify("Sorry, that is not a folder you can view")
             'Revert to previous path
             FileViewer1.Path = filePath
@@ -101,12 +104,16 @@ Public Class DocBrowser
             ' A failure here is shown as a notification with the file name.
             proc.Start()
         Catch ex As Exception
-            img = System.Drawing.Image.FromFile(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wgcustomerdetails.ico"))
-            'Creates the thumbnail image
-            'and sets it as NotificationWindow1's corner image
-            NotificationWindow1.CornerImage = img.GetThumbnailImage(32, 32, Nothing, CType(Nothing, IntPtr))
+            If NotificationWindow1.CornerImage Is Nothing Then
+                img = System.Drawing.Image.FromFile(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wgcustomerdetails.ico"))
+                'Creates the thumbnail image
+                'and sets it as NotificationWindow1's corner image
+                NotificationWindow1.CornerImage = img.GetThumbnailImage(32, 32, Nothing, CType(Nothing, IntPtr))
+                img.Dispose()
+            End If
             frmNotification = NotificationWindow1.Notify("Couldn't open " & fileName)
         End Try
+        proc.Dispose()
 
     End Sub
 

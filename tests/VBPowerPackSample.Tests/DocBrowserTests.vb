@@ -33,9 +33,13 @@ Public Class DocBrowserTests
         Directory.Delete(gone)
         Click(browser.FolderViewer1, node)
         Assert.NotNull(OpenWindow("Sorry, that is not a folder you can view"))
-        Assert.NotNull(browser.NotificationWindow1.CornerImage)
+        Dim corner As Image = browser.NotificationWindow1.CornerImage
+        Assert.NotNull(corner)
         Assert.Equal(folder, browser.FileViewer1.Path)
         Assert.Equal({"a.txt"}, Names(browser.FileViewer1))
+        ' Another click shows the same corner image, not a new one.
+        Click(browser.FolderViewer1, node)
+        Assert.Same(corner, browser.NotificationWindow1.CornerImage)
     End Sub
 
     <Fact>
@@ -94,6 +98,9 @@ Public Class DocBrowserTests
             Threading.Thread.Sleep(50)
         Loop
         Assert.True(File.Exists(mark))
+        ' The process object that started it is let go.
+        Dim proc As Process = GetType(DocBrowser).GetField("proc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(browser)
+        Assert.Throws(Of InvalidOperationException)(Function() proc.HasExited)
     End Sub
 
     <Fact>
@@ -103,7 +110,10 @@ Public Class DocBrowserTests
         File.Delete(Path.Combine(folder, "gone.txt"))
         DoubleClick(browser.FileViewer1, "gone.txt")
         Assert.NotNull(OpenWindow("Couldn't open gone.txt"))
-        Assert.NotNull(browser.NotificationWindow1.CornerImage)
+        Dim corner As Image = browser.NotificationWindow1.CornerImage
+        Assert.NotNull(corner)
+        DoubleClick(browser.FileViewer1, "gone.txt")
+        Assert.Same(corner, browser.NotificationWindow1.CornerImage)
     End Sub
 
     <Fact>
