@@ -74,7 +74,7 @@ Public Class DocBrowser
                 img = System.Drawing.Image.FromFile(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wgcustomerdetails.ico"))
                 'Creates the thumbnail image
                 'and sets it as NotificationWindow1's corner image
-                NotificationWindow1.CornerImage = img.GetThumbnailImage(32, 32, Nothing, CType(Nothing, IntPtr))
+                NotificationWindow1.CornerImage = img.GetThumbnailImage(32, 32, Nothing, IntPtr.Zero)
                 img.Dispose()
             End If
             frmNotification = NotificationWindow1.Notify("Sorry, that is not a folder you can view")
@@ -108,7 +108,7 @@ Public Class DocBrowser
                 img = System.Drawing.Image.FromFile(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "wgcustomerdetails.ico"))
                 'Creates the thumbnail image
                 'and sets it as NotificationWindow1's corner image
-                NotificationWindow1.CornerImage = img.GetThumbnailImage(32, 32, Nothing, CType(Nothing, IntPtr))
+                NotificationWindow1.CornerImage = img.GetThumbnailImage(32, 32, Nothing, IntPtr.Zero)
                 img.Dispose()
             End If
             frmNotification = NotificationWindow1.Notify("Couldn't open " & fileName)
